@@ -1,0 +1,2 @@
+Public Class Conditions
+End Class

@@ -1,0 +1,2 @@
+Public Class Registration
+End Class
