@@ -272,9 +272,9 @@ Public Class frmLic
         If txtReqCodeGen.Text <> String.Empty Then
             If txtUserName.Text <> String.Empty Then
                 If fbd1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    Dim sw5 As New StreamWriter(fbd1.SelectedPath + "\Licence_Request_Code_file.txt")
-                    sw5.Write(txtUserName.Text + "-" + txtReqCodeGen.Text)
-                    sw5.Close()
+                    Dim requestWriter As New StreamWriter(fbd1.SelectedPath + "\Licence_Request_Code_file.txt")
+                    requestWriter.Write(txtUserName.Text + "-" + txtReqCodeGen.Text)
+                    requestWriter.Close()
                     If G.demo = True Then
                         MessageBox.Show("License request key was successfully done, and file is saved successfully in " & fbd1.SelectedPath & "\Licence_Request_Code_file.txt" & vbNewLine & _
                                     "File contains Request code you have to send to Developer or Reseller." & vbNewLine & _
@@ -301,9 +301,9 @@ Public Class frmLic
         ofd1.FileName = "*.txt"
         If ofd1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
-                Dim sw6 As New StreamReader(ofd1.FileName)
-                txtLibKeyIn.Text = sw6.ReadToEnd
-                sw6.Close()
+                Dim keyReader As New StreamReader(ofd1.FileName)
+                txtLibKeyIn.Text = keyReader.ReadToEnd
+                keyReader.Close()
             Catch
                 MessageBox.Show("Error in opening activation code from file. Text file is corrupted or does not contains any activation code." + vbNewLine + _
                                 "The text file should start with your User name, followed by the '-' character, and than your Activation code.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -319,7 +319,7 @@ Public Class frmLic
                 str = String.Empty
                 fn11 = FreeFile()
                 FileOpen(fn11, (System.Windows.Forms.Application.StartupPath & "\licence.ini"), OpenMode.Random, , , 25)
-                Dim sw9 As New StreamWriter(System.Windows.Forms.Application.StartupPath & "\licencedec.txt")
+                Dim decodedWriter As New StreamWriter(System.Windows.Forms.Application.StartupPath & "\licencedec.txt")
                 Dim rec As Integer = 1
                 Do While Not EOF(fn11)
                     FileGet(fn11, str, rec)
@@ -328,10 +328,10 @@ Public Class frmLic
                     For seg2 = 0 To str.Length - 1
                         line1 = line1 & Chr(Asc(str.Substring(seg2, 1)) - 25)
                     Next seg2
-                    sw9.WriteLine(line1)
+                    decodedWriter.WriteLine(line1)
                     rec += 1
                 Loop
-                sw9.Close()
+                decodedWriter.Close()
                 FileClose(fn11)
             End If
         End If
