@@ -81,8 +81,7 @@ Public Class frmLic
                     End If
                     btnCntTrial.Text = "Continue with trial " + G.sRemainingTrialDays.ToString + " days left"
                     btnCntTrial.Enabled = True
-                    Dim x10 As String = G.al.InstallationCode(Nothing, Nothing)
-                    txtReqCodeGen.Text = x10
+                    txtReqCodeGen.Text = G.al.InstallationCode(Nothing, Nothing)
                 Else
                     If G.demo = True Then
                         MessageBox.Show("Licence is valid until: " + G.sExpirationDate + vbNewLine + _
@@ -93,16 +92,14 @@ Public Class frmLic
                     End If
                     btnCntTrial.Text = "Continue with trial "
                     btnCntTrial.Enabled = True
-                    Dim x10 As String = G.al.InstallationCode(Nothing, Nothing)
-                    txtReqCodeGen.Text = x10
+                    txtReqCodeGen.Text = G.al.InstallationCode(Nothing, Nothing)
                 End If
             End If
         Catch ex As Exception 'the program was not regged
             backupver1licencetimer()
             btnCntTrial.Text = "Start using trial program"
             Me.Text = "TransCrypt Activation Failed"
-            Dim x10 As String = G.al.InstallationCode(Nothing, Nothing)
-            txtReqCodeGen.Text = x10
+            txtReqCodeGen.Text = G.al.InstallationCode(Nothing, Nothing)
             If G.demo = True Then
                 MessageBox.Show("Trial version is not active." + vbNewLine + _
                                       "Please buy full version or contact developer for a licence key!", "Activation failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
