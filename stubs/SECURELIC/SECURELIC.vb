@@ -49,7 +49,6 @@ End Interface
 
 Public Class ActiveLock
     Implements IActiveLock
-    Private appPath As String
 
     Public Property SoftwareName As String Implements IActiveLock.SoftwareName
     Public Property SoftwareVersion As String Implements IActiveLock.SoftwareVersion
@@ -65,7 +64,6 @@ Public Class ActiveLock
     Public ReadOnly Property EventNotifier As New ActiveLockEventNotifier Implements IActiveLock.EventNotifier
 
     Public Sub Init(ByVal AppPath As String, ByRef AutoRegisterKey As String) Implements IActiveLock.Init
-        Me.appPath = AppPath
     End Sub
 
     Public Sub Acquire(ByRef strMsg As String, ByRef strRemainingTrialDays As String, ByRef strRemainingTrialRuns As String, ByRef strTrialLength As String, ByRef strUsedDays As String, ByRef strExpirationDate As String, ByRef strRegisteredUser As String, ByRef strRegisteredLevel As String, ByRef strLicenseClass As String, ByRef strMaxCount As String, ByRef strLicenseFileType As String, ByVal strLicenseType As Object) Implements IActiveLock.Acquire
