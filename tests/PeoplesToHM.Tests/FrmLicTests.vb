@@ -111,6 +111,7 @@ Public Class FrmLicTests
         Dim file As String = Path.Combine(dir, "key.txt")
         IO.File.WriteAllText(file, "KEY-FROM-FILE")
         Start()
+        f.ofd1.InitialDirectory = dir
         Answer(AddressOf f.btnOpenLic.PerformClick, file)
         Assert.Equal("KEY-FROM-FILE", f.txtLibKeyIn.Text)
     End Sub
